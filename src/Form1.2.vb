@@ -22,9 +22,24 @@ Partial Public Class Form1
 
     Private 飾り画像がある As Boolean
 
-    Private リンク管理 As 内部リンク管理
+    Private リンク管理 As New 内部リンク管理
 
     Private ShiftDown As Boolean    '単独ShiftUpでのみフォルダメニュー表示させたい
+
+    Private タイトル等の差分サイズ As Size
+    Private 行数 As Integer
+    Private ボタンSize As Size
+
+    Private Const ホットキーのID As Integer = 1
+    Private ホットキー有り As Boolean
+    Private hWnd As IntPtr          'アクティブ化の前に前面だったウィンドウ
+    Private processId As Integer
+
+    Private マウスを押さえた所のix As Integer
+    Private Drop済 As Boolean
+
+    Public FM_設定_ボタン表現 As Form設定_ボタン表現
+    Public FM_設定_ボタン表現_isOpen As Boolean
 
     Private Sub ABCアイコン読込(ByVal iconType As String, ByRef iconImages() As Image)
         Dim fn As String = ""
@@ -35,7 +50,7 @@ Partial Public Class Form1
                 fn = Mid(KeyNames, ix + 1, 1)
                 If fn <> "" Then
                     If InStr(";,./", fn) > 0 Then fn = StrConv(fn, VbStrConv.Wide)
-                    path = Module1.GetDefPath() & "\" & iconType & "\" & fn & ".png"
+                    path = IO.Path.Combine(Module1.GetDefPath(), iconType, fn & ".png")
                     iconImages(ix) = New Bitmap(path)
                 End If
             Next

@@ -392,7 +392,7 @@ Partial Public Class Form1
         ListBoxファイル.BringToFront()
     End Sub
 
-    Private 履歴 As フォルダ履歴
+    Private 履歴 As New フォルダ履歴
 
 
     Private Sub 貼り付け()

@@ -43,6 +43,25 @@ Partial Public Class Form1
         Public Attributes As Integer
     End Structure
 
+    Private Declare Function RegisterHotKey Lib "user32" (ByVal hWnd As IntPtr, ByVal id As Integer, ByVal fsModifiers As Integer, ByVal vk As Integer) As Integer
+    Private Declare Function UnregisterHotKey Lib "user32" (ByVal hWnd As IntPtr, ByVal id As Integer) As Integer
+    Private Declare Function GetForegroundWindow Lib "user32" () As IntPtr
+    Private Declare Function ExitWindowsEx Lib "user32" (ByVal uFlags As ExitWindows, ByVal dwReason As Integer) As Integer
+    Private Declare Auto Function SHGetFileInfo Lib "shell32" (ByVal pszPath As String, ByVal dwFileAttributes As Integer, ByRef psfi As SHFILEINFO, ByVal cbFileInfo As Integer, ByVal uFlags As Integer) As IntPtr
+    Private Declare Function GetCurrentProcess Lib "kernel32" () As IntPtr
+    Private Declare Function OpenProcessToken Lib "advapi32" (ByVal ProcessHandle As IntPtr, ByVal DesiredAccess As Integer, ByRef TokenHandle As IntPtr) As Integer
+    Private Declare Auto Function LookupPrivilegeValue Lib "advapi32" (ByVal lpSystemName As String, ByVal lpName As String, ByRef lpLuid As Long) As Integer
+    Private Declare Function AdjustTokenPrivileges Lib "advapi32" (ByVal TokenHandle As IntPtr, ByVal DisableAllPrivileges As Boolean, ByRef NewState As TOKEN_PRIVILEGES, ByVal BufferLength As Integer, ByVal PreviousState As IntPtr, ByVal ReturnLength As IntPtr) As Integer
+
+    ''' <summary>
+    ''' Takes the hotkey as WM_HOTKEY's LParam carries it (modifiers in the low word, key code in
+    ''' the high word) and records whether the registration succeeded.
+    ''' </summary>
+    Private Function RegisterHotKey(ByVal hWnd As IntPtr, ByVal id As Integer, ByVal 識別 As IntPtr) As Boolean
+        ホットキー有り = RegisterHotKey(hWnd, id, 識別.ToInt32 And &HFFFF, 識別.ToInt32 >> 16) <> 0
+        Return ホットキー有り
+    End Function
+
     Partial Public Class 内部リンク管理
 
         ''' <summary>

@@ -65,6 +65,16 @@ Partial Public Class Form1
         If InStr(shifts, "Ctrl") > 0 Then hM = hM Or 2
         Return hM
     End Function
+    ''' <summary>
+    ''' What WM_HOTKEY carries in LParam for My.Settings.HotKey: the modifier flags in the low word
+    ''' and the key code in the high word. For example, F1 alone gives 112 &lt;&lt; 16.
+    ''' </summary>
+    Private ReadOnly Property ホットキー識別 As IntPtr
+        Get
+            Dim k As Keys = My.Settings.HotKey
+            Return New IntPtr(getHotModifier(k And Keys.Modifiers) Or (CInt(k And Keys.KeyCode) << 16))
+        End Get
+    End Property
     Protected Overrides Sub WndProc(ByRef m As Message)
         Dim wParam As Integer = m.WParam.ToInt32()
         Select Case m.Msg
@@ -137,7 +147,7 @@ Partial Public Class Form1
 #Region "ランチフォルダの変更監視"
     Private Sub WatcherStart()
         Watcher = New FileSystemWatcher
-        Watcher.Path = My.Settings.ランチフォルダ
+        Watcher.Path = ランチフォルダ
 
         ' Only names are watched: creates, deletes and renames, not content writes.
         Watcher.NotifyFilter = NotifyFilters.FileName Or NotifyFilters.DirectoryName
@@ -261,6 +271,17 @@ Partial Public Class Form1
         Location.Y = (i \ 列数) * (ボタンSize.Height + 格子幅) + 格子幅
         Return Location
     End Function
+    ''' <summary>
+    ''' The area holds the whole grid with a gap around every button. For example, 5 columns of
+    ''' width 96 with a gap of 4 give 5*(96+4)+4 = 504. The gaps show the form's back colour.
+    ''' </summary>
+    Private Sub ボタン領域設定()
+        Dim 格子幅 As Integer = ボタン情報.格子幅
+        ボタンSize = ボタン情報.size
+        ボタン領域size.Width = 列数 * (ボタンSize.Width + 格子幅) + 格子幅
+        ボタン領域size.Height = 行数 * (ボタンSize.Height + 格子幅) + 格子幅
+        Me.BackColor = ボタン情報.格子色
+    End Sub
     Private Sub ABCアイコン読込()
         ABCアイコン読込("icons16", ABCiconImages16)
     End Sub

@@ -438,6 +438,15 @@ Public Class Form設定_ボタン表現
         サイズ変更()
     End Sub
 
+    ''' <summary>
+    ''' The button size follows both boxes, and the rebuild is requested like the other changes.
+    ''' </summary>
+    Private Sub サイズ変更()
+        ボタン情報.size = New Size(NumericUpDown横幅.Value, NumericUpDown縦幅.Value)
+        Buttonサンプル.Size = ボタン情報.size
+        適用依頼()
+    End Sub
+
     Private Sub Button閉じる_Click(sender As Object, e As EventArgs) Handles Button閉じる.Click
         Me.Close()
     End Sub

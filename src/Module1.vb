@@ -243,7 +243,7 @@ Module Module1
         '作成
         lnk.Save()
 
-        System.Runtime.InteropServices.Marshal.ReleaseComObject(lnk)
+        If System.Runtime.InteropServices.Marshal.IsComObject(lnk) Then System.Runtime.InteropServices.Marshal.ReleaseComObject(lnk)
     End Sub
 
     Public Sub URLショートカットの作成(ByVal shortcutPath As String, ByVal targetUrl As String)

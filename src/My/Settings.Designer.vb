@@ -298,7 +298,7 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("Del")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Delete")>  _
         Public Property key_削除() As Global.System.Windows.Forms.Keys
             Get
                 Return CType(Me("key_削除"),Global.System.Windows.Forms.Keys)

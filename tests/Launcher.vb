@@ -1,0 +1,69 @@
+Imports System.Reflection
+
+''' <summary>
+''' Each test gets a launch folder of its own and the launcher that the program creates: the
+''' default instance of Form1, shown, so that its Load runs as at start. Closing it at the end lets
+''' the next test get a new one.
+''' </summary>
+Public MustInherit Class Launcher
+    Implements IDisposable
+
+    Protected ReadOnly Box As String = Path.Combine(Path.GetTempPath(), "hbl-" & Guid.NewGuid().ToString("N"))
+    Private _form As HandBoxLaunch.Form1
+
+    Protected Sub New()
+        Directory.CreateDirectory(Box)
+        HandBoxLaunch.My.MySettings.Default.Reset()
+        HandBoxLaunch.My.MySettings.Default.LunchBoxPath = Box
+    End Sub
+
+    Protected ReadOnly Property Form As HandBoxLaunch.Form1
+        Get
+            If _form Is Nothing Then
+                _form = HandBoxLaunch.My.MyProject.Forms.Form1
+                _form.Show()
+                Application.DoEvents()
+            End If
+            Return _form
+        End Get
+    End Property
+
+    Protected Function Entry(name As String, Optional isFolder As Boolean = False) As String
+        Dim p As String = Path.Combine(Box, name)
+        If isFolder Then Directory.CreateDirectory(p) Else File.WriteAllText(p, name)
+        Return p
+    End Function
+
+    Protected Function Button(key As String) As Button
+        Return Form.Controls.OfType(Of Button)().First(Function(b) b.Name = CStr(HandBoxLaunch.My.MySettings.Default.KeyNames.IndexOf(key)))
+    End Function
+
+    Protected Sub Press(keyData As Keys)
+        Dim e As New KeyEventArgs(keyData)
+        Call_(GetType(Control), "OnKeyDown", e)
+        Call_(GetType(Control), "OnKeyUp", e)
+        Application.DoEvents()
+    End Sub
+
+    Protected Function Field(name As String) As Object
+        Return GetType(HandBoxLaunch.Form1).GetField(name, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).GetValue(Form)
+    End Function
+
+    Protected Function Call_(name As String, ParamArray args() As Object) As Object
+        Return Call_(GetType(HandBoxLaunch.Form1), name, args)
+    End Function
+
+    Private Function Call_(type As Type, name As String, ParamArray args() As Object) As Object
+        Dim m As MethodInfo = type.GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public, Nothing, args.Select(Function(a) a.GetType()).ToArray(), Nothing)
+        Return m.Invoke(Form, args)
+    End Function
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        If _form IsNot Nothing Then _form.Close()
+        Application.DoEvents()
+        Try
+            Directory.Delete(Box, True)
+        Catch ex As IOException
+        End Try
+    End Sub
+End Class
