@@ -325,7 +325,7 @@ Partial Public Class Form1
         Dim pathL As String = Mid(ランチフォルダ, pathLen + 2)
         Dim sb As New System.Text.StringBuilder
         If pathL <> "" Then
-            Dim p() As String = Split(pathL, "\")
+            Dim p() As String = Split(pathL, IO.Path.DirectorySeparatorChar)
             Dim path As String
             For ix As Integer = 0 To p.Length - 1
                 path = p(ix)
@@ -560,13 +560,13 @@ Partial Public Class Form1
 
     Private Sub 上をSelect()
         If 0 <= 選択ix - 列数 Then
-            選択ix -= 5
+            選択ix -= 列数
             menuButtons(選択ix).Select()
         End If
     End Sub
     Private Sub 下をSelect()
         If 選択ix + 列数 <= IxMax Then
-            選択ix += 5
+            選択ix += 列数
             menuButtons(選択ix).Select()
         End If
     End Sub
