@@ -38,15 +38,58 @@ Public MustInherit Class Launcher
         Return Form.Controls.OfType(Of Button)().First(Function(b) b.Name = CStr(HandBoxLaunch.My.MySettings.Default.KeyNames.IndexOf(key)))
     End Function
 
+    Protected Shared Sub WaitFor(condition As Func(Of Boolean))
+        Dim until As Date = Now.AddSeconds(10)
+        Do Until condition() OrElse Now > until
+            Application.DoEvents()
+            Threading.Thread.Sleep(20)
+        Loop
+    End Sub
+
+    Protected Function Script(name As String, Optional folder As String = Nothing) As String
+        Dim p As String = Path.Combine(If(folder, Box), name)
+        File.WriteAllText(p, "#!/bin/sh" & vbLf & "echo ran > '" & p & ".ran'" & vbLf)
+        Process.Start("chmod", "+x '" & p & "'").WaitForExit()
+        Return p
+    End Function
+
     Protected Sub Press(keyData As Keys)
-        Dim e As New KeyEventArgs(keyData)
-        Call_(GetType(Control), "OnKeyDown", e)
-        Call_(GetType(Control), "OnKeyUp", e)
+        KeyDown(keyData)
+        KeyUp(keyData)
         Application.DoEvents()
     End Sub
 
+    Protected Sub KeyDown(keyData As Keys)
+        Call_(GetType(Control), "OnKeyDown", New KeyEventArgs(keyData))
+    End Sub
+
+    Protected Sub KeyUp(keyData As Keys)
+        Call_(GetType(Control), "OnKeyUp", New KeyEventArgs(keyData))
+    End Sub
+
+    Protected Sub MouseCall(control As Control, name As String, e As EventArgs)
+        GetType(Control).GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(control, {e})
+        Application.DoEvents()
+    End Sub
+
+    Protected Sub Hover(key As String)
+        MouseCall(Button(key), "OnMouseHover", EventArgs.Empty)
+    End Sub
+
+    Protected Sub HotKeyMessage(lParam As IntPtr)
+        Dim m As Message = Message.Create(Form.Handle, &H312, New IntPtr(1), lParam)
+        GetType(HandBoxLaunch.Form1).GetMethod("WndProc", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(Form, {m})
+        Application.DoEvents()
+    End Sub
+
+    Protected Sub SetField(name As String, value As Object)
+        GetType(HandBoxLaunch.Form1).GetField(name, BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(Form, value)
+    End Sub
+
     Protected Function Field(name As String) As Object
-        Return GetType(HandBoxLaunch.Form1).GetField(name, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).GetValue(Form)
+        Dim f As FieldInfo = GetType(HandBoxLaunch.Form1).GetField(name, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public)
+        If f Is Nothing Then Return GetType(HandBoxLaunch.Form1).GetProperty(name, BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(Form)
+        Return f.GetValue(Form)
     End Function
 
     Protected Function Call_(name As String, ParamArray args() As Object) As Object
