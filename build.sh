@@ -19,8 +19,8 @@ export MONO_IOMAP=all
 case "${1:-}" in
   test)
     dotnet build -nologo tests/HandBoxLaunch.Tests.vbproj
-    exec xvfb-run -a -s "-screen 0 1280x800x24" mono tests/bin/Debug/xunit.console.exe \
-      tests/bin/Debug/HandBoxLaunch.Tests.dll -noappdomain -noshadow -parallel none
+    exec timeout 900 xvfb-run -a -s "-screen 0 1280x800x24" mono tests/bin/Debug/xunit.console.exe \
+      tests/bin/Debug/HandBoxLaunch.Tests.dll -noappdomain -noshadow -parallel none -verbose
     ;;
   start)
     dotnet build -nologo src/HandBoxLaunch.vbproj

@@ -494,10 +494,10 @@ Partial Public Class Form1
     Private Sub フォルダリンク作成(ByVal CopyedPath As String, ByVal destfile As String)
         Dim FilePath As String
         If isランチ内(CopyedPath) Then
-            FilePath = Pathの拡張子変更(destfile, "")
+            FilePath = Pathの拡張子変更(destfile, C_launchLnk)
             リンク管理.登録(FilePath, CopyedPath)
         Else
-            FilePath = Pathの拡張子変更(destfile, "")
+            FilePath = Pathの拡張子変更(destfile, ".lnk")
             ショートカットファイルの作成(FilePath, "", CopyedPath)
         End If
 
@@ -509,6 +509,7 @@ Partial Public Class Form1
     Private Function クリップタイプ() As String
         Dim data() As Byte = New Byte(3) {}
         Dim obj As Object = My.Computer.Clipboard.GetData("Preferred DropEffect")
+        obj.Position = 0    '同じプロセス内では書き込んだ位置のままの stream が返る
         obj.Read(data, 0, data.Length)
         Select Case data(0)
             Case 2

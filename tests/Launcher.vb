@@ -53,6 +53,28 @@ Public MustInherit Class Launcher
         Return p
     End Function
 
+    ''' <summary>
+    ''' Runs the action on the first shown form that fits, once the modal dialog that the next call
+    ''' opens is up, and again while that dialog stays open.
+    ''' </summary>
+    Protected Shared Sub OnDialog(Of T As Form)(action As Action(Of T), Optional fits As Func(Of T, Boolean) = Nothing)
+        Dim timer As New Timer With {.Interval = 100}
+        Dim shown As T = Nothing
+        AddHandler timer.Tick, Sub()
+                                   If shown Is Nothing Then shown = Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(x) x.Visible AndAlso (fits Is Nothing OrElse fits(x)))
+                                   If shown Is Nothing Then Return
+                                   If shown.Visible Then action(shown) Else timer.Dispose()
+                               End Sub
+        timer.Start()
+    End Sub
+
+    Protected Sub Drop(target As Control, data As DataObject, Optional effect As DragDropEffects = DragDropEffects.None)
+        Dim e As New DragEventArgs(data, 0, 0, 0, DragDropEffects.All, DragDropEffects.None)
+        MouseCall(target, "OnDragEnter", e)
+        If effect <> DragDropEffects.None Then e.Effect = effect
+        MouseCall(target, "OnDragDrop", e)
+    End Sub
+
     Protected Sub Press(keyData As Keys)
         KeyDown(keyData)
         KeyUp(keyData)
@@ -104,6 +126,7 @@ Public MustInherit Class Launcher
     Public Sub Dispose() Implements IDisposable.Dispose
         If _form IsNot Nothing Then _form.Close()
         Application.DoEvents()
+        Directory.SetCurrentDirectory(AppDomain.CurrentDomain.BaseDirectory)
         Try
             Directory.Delete(Box, True)
         Catch ex As IOException
