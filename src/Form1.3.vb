@@ -387,6 +387,9 @@ Partial Public Class Form1
         Dim f As New Form設定_ランチフォルダ
         ' The launcher is rebuilt only on OK. Cancel leaves the current layout.
         If f.ShowDialog() = Windows.Forms.DialogResult.OK Then
+            ランチフォルダ存在確認()
+            リンク管理.Load()
+            履歴.clear()
             再構築()
         End If
 
@@ -804,7 +807,7 @@ Scene_F:
 #Region "使用説明"
 
     Private Sub 使用説明()
-        実行(Path.Combine(My.Application.Info.DirectoryPath, "doc\index.html"))
+        実行(Path.Combine(My.Application.Info.DirectoryPath, "doc", "index.html"))
     End Sub
 
 #End Region
