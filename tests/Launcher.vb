@@ -104,10 +104,6 @@ Public MustInherit Class Launcher
         Application.DoEvents()
     End Sub
 
-    Protected Sub SetField(name As String, value As Object)
-        GetType(HandBoxLaunch.Form1).GetField(name, BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(Form, value)
-    End Sub
-
     Protected Function Field(name As String) As Object
         Dim f As FieldInfo = GetType(HandBoxLaunch.Form1).GetField(name, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public)
         If f Is Nothing Then Return GetType(HandBoxLaunch.Form1).GetProperty(name, BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(Form)
