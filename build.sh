@@ -12,7 +12,7 @@ packages="mono-runtime mono-devel libmono-system-windows-forms4.0-cil libmono-i1
 missing=$(for p in $packages; do dpkg -s "$p" >/dev/null 2>&1 || echo "$p"; done)
 if [ -n "$missing" ]; then
   apt-get update
-  DEBIAN_FRONTEND=noninteractive apt-get install -y --no-install-recommends $missing
+  DEBIAN_FRONTEND=noninteractive apt-get install -y $missing
 fi
 export MONO_IOMAP=all
 
