@@ -67,7 +67,7 @@ Partial Public Class Form1
     End Function
     ''' <summary>
     ''' What WM_HOTKEY carries in LParam for My.Settings.HotKey: the modifier flags in the low word
-    ''' and the key code in the high word. For example, F1 alone gives 112 &lt;&lt; 16.
+    ''' and the key code in the high word. For example, F1 alone gives 0 and 112.
     ''' </summary>
     Private ReadOnly Property ホットキー識別 As IntPtr
         Get
