@@ -25,7 +25,7 @@ case "${1:-}" in
   start)
     dotnet build -nologo src/HandBoxLaunch.vbproj
     if [ -z "${DISPLAY:-}" ]; then
-      exec xvfb-run -n 99 -s "-screen 0 1280x800x24" mono src/bin/Debug/HandBoxLaunch.exe
+      exec xvfb-run -n 99 -s "-screen 0 1280x800x24 -ac" mono src/bin/Debug/HandBoxLaunch.exe
     fi
     exec mono src/bin/Debug/HandBoxLaunch.exe
     ;;
