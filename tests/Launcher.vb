@@ -110,10 +110,6 @@ Public MustInherit Class Launcher
         Return f.GetValue(Form)
     End Function
 
-    Protected Function Call_(name As String, ParamArray args() As Object) As Object
-        Return Call_(GetType(HandBoxLaunch.Form1), name, args)
-    End Function
-
     Private Function Call_(type As Type, name As String, ParamArray args() As Object) As Object
         Dim m As MethodInfo = type.GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public, Nothing, args.Select(Function(a) a.GetType()).ToArray(), Nothing)
         Return m.Invoke(Form, args)
