@@ -440,9 +440,10 @@ Public Class Form設定_ボタン表現
 
     ''' <summary>
     ''' The button size follows both boxes, and the rebuild is requested like the other changes.
+    ''' While a definition loads, the boxes are set one by one, so the size it holds is kept.
     ''' </summary>
     Private Sub サイズ変更()
-        ボタン情報.size = New Size(NumericUpDown横幅.Value, NumericUpDown縦幅.Value)
+        If Not 読み込み中 Then ボタン情報.size = New Size(NumericUpDown横幅.Value, NumericUpDown縦幅.Value)
         Buttonサンプル.Size = ボタン情報.size
         適用依頼()
     End Sub

@@ -50,10 +50,11 @@ Public Class SettingsTests
         Assert.Equal("A", f.ComboBox定義名.Text)
         Form.ToolStripMenuItemボタン表現の設定.PerformClick()
         Assert.Same(f, Form.FM_設定_ボタン表現)
+        Assert.Equal(46D, f.NumericUpDown縦幅.Value)
 
         f.NumericUpDown横幅.Value = 120
         WaitFor(Function() Button("Q").Width = 120)
-        Assert.Equal(120, Button("Q").Width)
+        Assert.Equal(New Size(120, 46), Button("Q").Size)
 
         Dim name As String = "T" & Guid.NewGuid().ToString("N")
         f.ComboBox定義名.Text = name
@@ -61,6 +62,7 @@ Public Class SettingsTests
         f.Button保存.PerformClick()
         Dim saved As String = Path.Combine(ButtonDefPath(), name & ".xml")
         Assert.Contains("<Width>120</Width>", File.ReadAllText(saved))
+        Assert.Contains("<Height>46</Height>", File.ReadAllText(saved))
         Assert.Equal(name, Settings.ボタン定義)
 
         f.Close()
