@@ -8,7 +8,7 @@ set -euo pipefail
 cd "$(dirname "$0")"
 
 packages="mono-runtime mono-devel libmono-system-windows-forms4.0-cil libmono-i18n-cjk4.0-cil
-  libmono-system-xml-linq4.0-cil xvfb xauth gcc fonts-droid-fallback"
+  libmono-system-xml-linq4.0-cil xvfb xauth gcc libx11-dev fonts-droid-fallback"
 missing=$(for p in $packages; do dpkg -s "$p" >/dev/null 2>&1 || echo "$p"; done)
 if [ -n "$missing" ]; then
   apt-get update
