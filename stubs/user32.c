@@ -67,7 +67,9 @@ static void *listen_for_hotkeys(void *unused)
         pthread_mutex_lock(&hotkeys_lock);
         for (int i = 0; i < hotkey_count; i++) {
             struct hotkey *k = &hotkeys[i];
-            if (k->code != ev.xkey.keycode || k->mask != (ev.xkey.state & (ShiftMask | ControlMask | Mod1Mask | Mod4Mask))) continue;
+            if (k->code != ev.xkey.keycode
+                || k->mask != (ev.xkey.state & (ShiftMask | ControlMask | Mod1Mask | Mod4Mask)))
+                continue;
             XEvent m = { 0 };
             m.xclient.type = ClientMessage;
             m.xclient.window = k->hWnd;
