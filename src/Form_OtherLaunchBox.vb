@@ -26,14 +26,19 @@ Public Class Form設定_ランチフォルダ
     End Sub
 
     ''' <summary>
-    ''' Opens the folder through the shell, or the default folder when the box is empty.
+    ''' Opens the folder through the shell, or the default folder when the box is empty. A folder
+    ''' that cannot be opened shows the reason.
     ''' </summary>
     Private Sub Buttonフォルダ_Click(sender As Object, e As EventArgs) Handles Buttonフォルダ.Click
         Dim path As String = TextBoxフォルダ.Text
         If path = "" Then
             path = 標準基本フォルダ()
         End If
-        System.Diagnostics.Process.Start(path)
+        Try
+            System.Diagnostics.Process.Start(path)
+        Catch ex As Exception
+            MsgBox(ex.Message)
+        End Try
 
     End Sub
 

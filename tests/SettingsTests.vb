@@ -110,6 +110,15 @@ Public Class SettingsTests
             If folder = other Then Assert.Equal("here", Button("Q").Text)
         Next
         Assert.Equal(標準基本フォルダ(), Form.ランチフォルダ)
+
+        ' Opening a missing folder shows why, and the dialog goes on.
+        OnDialog(Of Form設定_ランチフォルダ)(Sub(d)
+                                          d.TextBoxフォルダ.Text = Path.Combine(Box, "missing")
+                                          OnDialog(Of Form)(Sub(m) m.Close(), Function(m) m.Text <> d.Text AndAlso m IsNot Form)
+                                          d.Buttonフォルダ.PerformClick()
+                                          d.ButtonCancel.PerformClick()
+                                      End Sub)
+        Form.ToolStripMenuItemランチボックスフォルダの場所の変更.PerformClick()
     End Sub
 
     <Fact>
