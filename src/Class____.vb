@@ -60,11 +60,12 @@ Public Class Class画像作成
 
             Try
 
-                Dim bmpFile As System.Drawing.Bitmap = System.Drawing.Image.FromStream(inStr)
+                Using bmpFile As System.Drawing.Bitmap = System.Drawing.Image.FromStream(inStr)
 
-                ' Copy the picture into a new Bitmap. Image.FromStream needs its stream open for
-                ' the image's life, and this stream closes at End Using.
-                Return New System.Drawing.Bitmap(bmpFile)
+                    ' Copy the picture into a new Bitmap. Image.FromStream needs its stream open for
+                    ' the image's life, and this stream closes at End Using.
+                    Return New System.Drawing.Bitmap(bmpFile)
+                End Using
 
             Catch ex As Exception
                 BeepMsg(元画像ファイルパス & vbCrLf & ex.Message, "")
@@ -215,7 +216,9 @@ Public Class Class画像作成
                     Case "png"
                         画像形式 = ImageFormat.Png
                     Case "ico"
-                        画像形式 = ImageFormat.Icon
+                        ' GDI+ has no icon encoder, so the icon file is written here.
+                        アイコン保存(If(表示率 = 1, btm0, btm1), 画像ファイルパス)
+                        画像形式 = Nothing
 
                     ' An unknown type writes nothing and shows no message.
                     Case Else
@@ -240,6 +243,22 @@ Public Class Class画像作成
             btm1.Dispose()
         End If
 
+    End Sub
+
+    ''' <summary>
+    ''' Writes an icon file that holds the picture as its one image, stored as PNG, which icon files
+    ''' may hold. A side of 256 is written as 0, as the format asks.
+    ''' </summary>
+    Private Sub アイコン保存(ByVal btm As Bitmap, ByVal path As String)
+        Using png As New MemoryStream, w As New BinaryWriter(File.Create(path))
+            btm.Save(png, ImageFormat.Png)
+            ' Header: reserved, type 1 (icon), 1 image. Entry: width, height, no palette, reserved,
+            ' 1 plane, 32 bits per pixel, then the image's length and its offset after these 22 bytes.
+            w.Write(New Byte() {0, 0, 1, 0, 1, 0, CByte(btm.Width Mod 256), CByte(btm.Height Mod 256), 0, 0, 1, 0, 32, 0})
+            w.Write(CInt(png.Length))
+            w.Write(22)
+            w.Write(png.ToArray())
+        End Using
     End Sub
 
     ''' <summary>

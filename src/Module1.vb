@@ -326,7 +326,10 @@ Module Module1
                     画像パス,
                     System.IO.FileMode.Open,
                     System.IO.FileAccess.Read)
-                Return CType(Image.FromStream(fs), Bitmap)
+                ' A copy, which needs neither the stream nor the decoded image after End Using.
+                Using img As Image = Image.FromStream(fs)
+                    Return New Bitmap(img)
+                End Using
             End Using
 
         Catch ex As Exception
