@@ -266,7 +266,9 @@ Partial Public Class Form1
                 files = Directory.GetDirectories(folPath)
             End If
             For Each f As String In files
-                Dim FirstStr As String = Path.GetFileNameWithoutExtension(f).Substring(0, 1)
+                ' A name that is only an extension, such as ".hidden", has no first character.
+                Dim FirstStr As String = Strings.Left(Path.GetFileNameWithoutExtension(f), 1)
+                If FirstStr = "" Then Continue For
                 ix = KeyNames.IndexOf(FirstStr)
                 If ix >= 0 Then
                     use(ix) = True

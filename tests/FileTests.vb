@@ -155,6 +155,7 @@ Public Class FileTests
         Assert.Equal(x, Module1.GetLinkTargetPath(Path.Combine(Box, "W x.lnk")))
         Drop(Button("E"), files(x), DragDropEffects.Copy)
         Assert.True(File.Exists(Path.Combine(Box, "E x.txt")))
+        Entry(Path.Combine("A Docs", ".hidden"))
         Drop(Button("A"), files(x), DragDropEffects.Move)
         Assert.True(File.Exists(Path.Combine(docs, "1 x.txt")))
         Assert.False(File.Exists(x))
