@@ -511,6 +511,8 @@ Partial Public Class Form1
     Private Function クリップタイプ() As String
         Dim data() As Byte = New Byte(3) {}
         Dim obj As Object = My.Computer.Clipboard.GetData("Preferred DropEffect")
+        ' A program that copies files without saying how to paste them means a copy.
+        If obj Is Nothing Then Return "COPY"
         obj.Position = 0    '同じプロセス内では書き込んだ位置のままの stream が返る
         obj.Read(data, 0, data.Length)
         Select Case data(0)

@@ -113,6 +113,13 @@ Public Class FileTests
         Press(Keys.Control Or Keys.V)
         Assert.True(File.Exists(Path.Combine(Box, "E run.sh")))
         Assert.False(File.Exists(Path.Combine(Box, "W run.sh")))
+
+        ' Another program's file list without a drop effect is pasted as a copy.
+        Form.ランチフォルダ読込表示()
+        System.Windows.Forms.Clipboard.SetData(DataFormats.FileDrop, {Path.Combine(Box, "Q run.sh")})
+        Hover("R")
+        Press(Keys.Control Or Keys.V)
+        Assert.True(File.Exists(Path.Combine(Box, "R run.sh")))
     End Sub
 
     <Fact>
