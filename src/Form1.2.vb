@@ -247,6 +247,7 @@ Partial Public Class Form1
             Else
                 Dim icn As Icon = Icon.ExtractAssociatedIcon(path)
                 img = icn.ToBitmap
+                icn.Dispose()
                 Dim lp As String
                 ' A .launchlnk file shows its target folder's icon with a link mark, in the folder
                 ' colours.
@@ -404,7 +405,9 @@ Partial Public Class Form1
         If hSuccess.Equals(IntPtr.Zero) Then
             Return Nothing
         End If
-        Return System.Drawing.Icon.FromHandle(fInfo.hIcon)
+        ' The copy owns a handle of its own, so the shell's handle is destroyed here.
+        getIcon = CType(System.Drawing.Icon.FromHandle(fInfo.hIcon).Clone(), Icon)
+        DestroyIcon(fInfo.hIcon)
     End Function
 
     Private Function Listboxの横幅計算() As Integer
@@ -441,22 +444,35 @@ Partial Public Class Form1
             Dim defW As Integer = rect.Width
             Dim defH As Integer = rect.Height
 
-            e.Graphics.FillRectangle(New SolidBrush(bcolor), defX + 1, defY + 1, defW - 3, defH - 3)
+            Dim bBrush As Brush = New SolidBrush(bcolor)
+            e.Graphics.FillRectangle(bBrush, defX + 1, defY + 1, defW - 3, defH - 3)
+            bBrush.Dispose()
 
             If (e.State And DrawItemState.Selected) = DrawItemState.Selected Then
                 Dim selectColor As Color = Color.FromArgb(200, 255, 200, 230)
-                e.Graphics.FillRectangle(New SolidBrush(selectColor), defX + 1, defY + 1, defW - 3, defH - 3)
+                Dim sBrush As Brush = New SolidBrush(selectColor)
+                e.Graphics.FillRectangle(sBrush, defX + 1, defY + 1, defW - 3, defH - 3)
+                sBrush.Dispose()
                 Dim p As Pen = New Pen(Color.FromArgb(255, 255, 50, 240), 2)
+                p.Dispose()
             End If
 
             Dim path As String = IO.Path.Combine(ランチフォルダ, スペース付文字)
-            Dim img As Image = getIcon(path).ToBitmap
-            e.Graphics.DrawImage(img, New Rectangle(defX, defY, 16, 16))
+            ' An entry without a shell icon, such as a file deleted since the list was filled, still
+            ' gets its text.
+            Dim icn As Icon = getIcon(path)
+            If icn IsNot Nothing Then
+                Dim img As Image = icn.ToBitmap
+                e.Graphics.DrawImage(img, New Rectangle(defX, defY, 16, 16))
+                img.Dispose()
+                icn.Dispose()
+            End If
             left += 16
 
             Dim fBrush As Brush = New SolidBrush(fcolor)
             e.Graphics.DrawString(スペース付文字, e.Font, fBrush,
                                   New RectangleF(left, defY + 1, defW, defH))
+            fBrush.Dispose()
 
             e.Graphics.DrawLine(Pens.SkyBlue, defX, defY + defH - 1, defX + defW - 2, defY + defH - 1)
         Catch ex As Exception

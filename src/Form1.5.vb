@@ -47,6 +47,7 @@ Partial Public Class Form1
     Private Declare Function UnregisterHotKey Lib "user32" (ByVal hWnd As IntPtr, ByVal id As Integer) As Integer
     Private Declare Function GetForegroundWindow Lib "user32" () As IntPtr
     Private Declare Function ExitWindowsEx Lib "user32" (ByVal uFlags As ExitWindows, ByVal dwReason As Integer) As Integer
+    Private Declare Function DestroyIcon Lib "user32" (ByVal hIcon As IntPtr) As Integer
     Private Declare Auto Function SHGetFileInfo Lib "shell32" (ByVal pszPath As String, ByVal dwFileAttributes As Integer, ByRef psfi As SHFILEINFO, ByVal cbFileInfo As Integer, ByVal uFlags As Integer) As IntPtr
     Private Declare Function GetCurrentProcess Lib "kernel32" () As IntPtr
     Private Declare Function OpenProcessToken Lib "advapi32" (ByVal ProcessHandle As IntPtr, ByVal DesiredAccess As Integer, ByRef TokenHandle As IntPtr) As Integer

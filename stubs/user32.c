@@ -9,6 +9,8 @@
 #include <X11/Xlib.h>
 #include <X11/keysym.h>
 
+extern int GdipDisposeImage(void *image);
+
 #define WM_HOTKEY 0x312
 #define MAX_HOTKEYS 16
 
@@ -157,6 +159,12 @@ unsigned int GetWindowThreadProcessId(void *hWnd, unsigned int *lpdwProcessId)
     if (lpdwProcessId)
         *lpdwProcessId = (unsigned int)getpid();
     return 0;
+}
+
+/* An HICON here is the libgdiplus bitmap that the shell32 stand-in hands out. */
+int DestroyIcon(void *hIcon)
+{
+    return GdipDisposeImage(hIcon) == 0;
 }
 
 int ExitWindowsEx(unsigned int uFlags, unsigned int dwReason)
