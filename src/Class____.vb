@@ -105,7 +105,7 @@ Public Class Class画像作成
             Case "縦幅指定"
                 倍率 = 枠幅 / y
             Case "対角線長"
-                倍率 = Math.Sqrt((枠幅 * 枠幅) / (x * x + y * y))
+                倍率 = Math.Sqrt((枠幅 * 枠幅) / (CDbl(x) * x + CDbl(y) * y))
             Case Else
                 倍率 = 枠幅 / Math.Max(x, y)
         End Select
@@ -191,15 +191,17 @@ Public Class Class画像作成
                 Dim ImageEncoders As ImageCodecInfo() = ImageCodecInfo.GetImageEncoders()
 
                 ' If no JPEG encoder is found, no file is written and no message is shown.
-                For Each ImageEncoder As ImageCodecInfo In ImageEncoders
-                    'TIFF,JPEG,BMP,PNGそれぞれ判定
-                    If ImageEncoder.MimeType = "image/jpeg" Then
-                        btm2.Save(画像ファイルパス, ImageEncoder, ep)
-                        Exit For
-                    End If
-                Next
-
-                btm2.Dispose()
+                Try
+                    For Each ImageEncoder As ImageCodecInfo In ImageEncoders
+                        'TIFF,JPEG,BMP,PNGそれぞれ判定
+                        If ImageEncoder.MimeType = "image/jpeg" Then
+                            btm2.Save(画像ファイルパス, ImageEncoder, ep)
+                            Exit For
+                        End If
+                    Next
+                Finally
+                    btm2.Dispose()
+                End Try
 
             Else
 

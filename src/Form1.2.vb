@@ -482,9 +482,9 @@ Partial Public Class Form1
 
     Private Sub Form1_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
         Dim bp As Boolean = True
-        ' Any key pressed with Shift arms ShiftDown. Every handled key clears it, so a lone Shift
-        ' press and release reaches KeyUp still armed.
-        If e.Shift Then ShiftDown = True
+        ' Only the Shift key itself arms ShiftDown and every other key clears it, so only a lone
+        ' Shift press and release reaches KeyUp still armed.
+        ShiftDown = (e.KeyCode = Keys.ShiftKey)
         ' Keys from the settings are tested first. When a setting equals one of the fixed keys
         ' below, the setting's action wins.
         Select Case e.KeyData
@@ -543,7 +543,7 @@ Partial Public Class Form1
                                 ランチボタン実行(ix)
                             Else
                                 ' Keys that are not handled are left unhandled, so other handlers
-                                ' and ShiftDown see them.
+                                ' see them.
                                 bp = False
                             End If
                         Else
@@ -556,8 +556,8 @@ Partial Public Class Form1
     End Sub
 
     Private Sub Form1_KeyUp(sender As Object, e As KeyEventArgs) Handles Me.KeyUp
-        ' Only a lone Shift press and release returns to the home launcher. Shift combined with a
-        ' handled key does not.
+        ' Only a lone Shift press and release returns to the home launcher. Shift combined with
+        ' another key does not.
         If ShiftDown Then ホームランチャ()
         ShiftDown = False
     End Sub

@@ -253,8 +253,8 @@ Partial Public Class Form1
     ''' <summary>
     ''' Hides the launcher and blocks the UI thread until the started program exits, so the caller's
     ''' power action runs only afterwards. An empty path does nothing, and any exception is
-    ''' swallowed. The current directory is set to the program's own folder so its relative paths
-    ''' resolve there.
+    ''' swallowed, with the launcher shown again. The current directory is set to the program's own
+    ''' folder so its relative paths resolve there.
     ''' </summary>
     Public Sub 待機実行(progPath As String)
         If progPath = "" Then Return
@@ -268,6 +268,7 @@ Partial Public Class Form1
             p.WaitForExit()
             Me.Visible = True
         Catch ex As Exception
+            Me.Visible = True
         End Try
     End Sub
 
@@ -334,6 +335,7 @@ Partial Public Class Form1
 
         'アクセストークンを調整する
         AdjustTokenPrivileges(hToken, False, TTP, 0, IntPtr.Zero, IntPtr.Zero)
+        CloseHandle(hToken)
 
     End Sub
 
@@ -670,7 +672,7 @@ Scene_F:
         Dim folderName As String
         With Form新規フォルダ作成
             .ShowDialog()
-            If .中止 Then Exit Sub
+            If .中止 Then .Dispose() : Exit Sub
             folderName = .TextBoxフォルダ名.Text
             .Dispose()
         End With

@@ -180,7 +180,9 @@ Partial Public Class Form1
         Dim filePath As String = ""
         Try
             filePath = IO.Path.Combine(GetDefPath(), "@icon.png")
+            Dim 前のアイコン As Image = 基本フォルダアイコン
             基本フォルダアイコン = New Bitmap(filePath)
+            If 前のアイコン IsNot Nothing Then 前のアイコン.Dispose()
         Catch ex As Exception
             ' On failure the previous icon is kept, and the path is reported.
             BeepMsg(filePath, "基本フォルダアイコン取得失敗")

@@ -64,9 +64,9 @@ Public Class Form_MsgBox
         ButtonCancel.ForeColor = Color.Gray
     End Sub
     Private Sub ButtonOK_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonOK.MouseEnter
-        ButtonCancel.ForeColor = Color.Black
+        ButtonOK.ForeColor = Color.Black
     End Sub
     Private Sub ButtonOK_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonOK.MouseLeave
-        ButtonCancel.ForeColor = Color.Gray
+        ButtonOK.ForeColor = Color.Gray
     End Sub
 End Class

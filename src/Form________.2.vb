@@ -146,9 +146,9 @@ Public Class Form設定_ボタン表現
     Private Sub サンプル設定(n As Integer)
         With ボタン情報
             Select Case n
-                Case 0 : Buttonサンプル.ForeColor = Color.Black : Buttonサンプル.FlatAppearance.BorderColor = .枠色0
-                Case 1 : Buttonサンプル.ForeColor = .foreColor1 : Buttonサンプル.FlatAppearance.BorderColor = .枠色1
-                Case 2 : Buttonサンプル.ForeColor = .foreColor2 : Buttonサンプル.FlatAppearance.BorderColor = .枠色2
+                Case 0 : Buttonサンプル.ForeColor = Color.Black : Buttonサンプル.FlatAppearance.BorderColor = .枠色0 : Buttonサンプル.BackColor = .backColor0
+                Case 1 : Buttonサンプル.ForeColor = .foreColor1 : Buttonサンプル.FlatAppearance.BorderColor = .枠色1 : Buttonサンプル.BackColor = .backColor1
+                Case 2 : Buttonサンプル.ForeColor = .foreColor2 : Buttonサンプル.FlatAppearance.BorderColor = .枠色2 : Buttonサンプル.BackColor = .backColor2
             End Select
             Buttonサンプル.FlatStyle = .FlatStyle
             Buttonサンプル.FlatAppearance.BorderSize = .枠幅
@@ -312,7 +312,7 @@ Public Class Form設定_ボタン表現
             .FullOpen = True
             If .ShowDialog() = Windows.Forms.DialogResult.OK Then
                 button.FlatAppearance.BorderColor = .Color
-                Buttonサンプル.FlatAppearance.BorderColor = .Color
+                If button IsNot Button格子枠色 Then Buttonサンプル.FlatAppearance.BorderColor = .Color
                 適用依頼()
             End If
         End With

@@ -384,14 +384,14 @@ Module Module1
     End Function
 
     ''' <summary>
-    ''' This is a plain, case-sensitive text prefix test, and an empty 短い方 counts every path as
-    ''' inside.
+    ''' This is a case-sensitive text test: the path itself or a path below it, so C:\L2 is not
+    ''' inside C:\L. An empty 短い方 counts every path as inside.
     ''' </summary>
     Public Function is配下(ByVal 短い方 As String, ByVal 長い方 As String) As Boolean
         If 短い方 = "" Then
             Return True
         End If
-        Return Left(長い方, Len(短い方)) = 短い方
+        Return 長い方 = 短い方 OrElse Left(長い方, Len(短い方) + 1) = 短い方 & IO.Path.DirectorySeparatorChar
     End Function
 #End Region
 #Region "キー情報"
