@@ -23,11 +23,11 @@ Public Class Classボタン情報
     Private Sub 保存用dataから読込()
         With 保存用data
             Me.font = StringToFont(.font)
-            Me.foreColor1 = StringToColoer(.foreColor1)
-            Me.foreColor2 = StringToColoer(.foreColor2)
-            Me.backColor0 = StringToColoer(.backColor0)
-            Me.backColor1 = StringToColoer(.backColor1)
-            Me.backColor2 = StringToColoer(.backColor2)
+            Me.foreColor1 = StringToColor(.foreColor1)
+            Me.foreColor2 = StringToColor(.foreColor2)
+            Me.backColor0 = StringToColor(.backColor0)
+            Me.backColor1 = StringToColor(.backColor1)
+            Me.backColor2 = StringToColor(.backColor2)
             Me.size = .size
             Me.FlatStyle = .FlatStyle
             Me.ImageAlign = .ImageAlign
@@ -35,22 +35,22 @@ Public Class Classボタン情報
             Me.TextImageRelation = .TextImageRelation
             Me.NewLineBySpace = .NewLineBySpace
             Me.格子幅 = .格子幅
-            Me.格子色 = StringToColoer(.格子色)
+            Me.格子色 = StringToColor(.格子色)
             Me.枠幅 = .枠幅
-            Me.枠色0 = StringToColoer(.枠色0)
-            Me.枠色1 = StringToColoer(.枠色1)
-            Me.枠色2 = StringToColoer(.枠色2)
+            Me.枠色0 = StringToColor(.枠色0)
+            Me.枠色1 = StringToColor(.枠色1)
+            Me.枠色2 = StringToColor(.枠色2)
         End With
     End Sub
 
     Private Sub 保存用dataに記入()
         With 保存用data
             .font = FontToString(Me.font)
-            .foreColor1 = ColoerToString(Me.foreColor1)
-            .foreColor2 = ColoerToString(Me.foreColor2)
-            .backColor0 = ColoerToString(Me.backColor0)
-            .backColor1 = ColoerToString(Me.backColor1)
-            .backColor2 = ColoerToString(Me.backColor2)
+            .foreColor1 = ColorToString(Me.foreColor1)
+            .foreColor2 = ColorToString(Me.foreColor2)
+            .backColor0 = ColorToString(Me.backColor0)
+            .backColor1 = ColorToString(Me.backColor1)
+            .backColor2 = ColorToString(Me.backColor2)
             .size = Me.size
             .FlatStyle = Me.FlatStyle
             .ImageAlign = Me.ImageAlign
@@ -58,11 +58,11 @@ Public Class Classボタン情報
             .TextImageRelation = Me.TextImageRelation
             .NewLineBySpace = Me.NewLineBySpace
             .格子幅 = Me.格子幅
-            .格子色 = ColoerToString(Me.格子色)
+            .格子色 = ColorToString(Me.格子色)
             .枠幅 = Me.枠幅
-            .枠色0 = ColoerToString(Me.枠色0)
-            .枠色1 = ColoerToString(Me.枠色1)
-            .枠色2 = ColoerToString(Me.枠色2)
+            .枠色0 = ColorToString(Me.枠色0)
+            .枠色1 = ColorToString(Me.枠色1)
+            .枠色2 = ColorToString(Me.枠色2)
         End With
     End Sub
 

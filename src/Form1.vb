@@ -244,11 +244,11 @@ Partial Public Class Form1
                 AddHandler .MouseDown, AddressOf menuButtons_MouseDown
                 AddHandler .MouseUp, AddressOf menuButtons_Mouseup
 
-                AddHandler .DragDrop, AddressOf menuBottons_DragDrop
-                AddHandler .DragEnter, AddressOf menuBottons_DragEnter
+                AddHandler .DragDrop, AddressOf menuButtons_DragDrop
+                AddHandler .DragEnter, AddressOf menuButtons_DragEnter
                 ' DragOver shares the DragEnter handler so the drop effect stays set while the
                 ' pointer moves.
-                AddHandler .DragOver, AddressOf menuBottons_DragEnter
+                AddHandler .DragOver, AddressOf menuButtons_DragEnter
 
                 AddHandler .MouseMove, AddressOf menuButtons_MouseMove
                 AddHandler .Enter, AddressOf menuButtons_Enter

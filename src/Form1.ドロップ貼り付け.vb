@@ -68,7 +68,7 @@ Partial Public Class Form1
 
     Dim 起動処理中 As Boolean
 
-    Private Sub menuBottons_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs)
+    Private Sub menuButtons_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs)
         If Timer1.Enabled Then Exit Sub
         If 起動処理中 Then Exit Sub
         Dim ix As Integer = CInt(Val(CType(sender, Button).Name))
@@ -112,7 +112,7 @@ Partial Public Class Form1
         End If
 
         If e.Data.GetDataPresent("UniformResourceLocator") Then
-            DragDromSubURL(folPath, FirstStr, e)
+            DragDropSubURL(folPath, FirstStr, e)
         Else
             Dim FileName As String = Path.GetFileName(追加path)
             Dim newFileName As String
@@ -174,7 +174,7 @@ Partial Public Class Form1
     End Sub
 
 
-    Public Sub DragDromSubURL(ByVal 作成フォルダ As String, ByVal 新頭文字 As String, ByVal e As System.Windows.Forms.DragEventArgs)
+    Public Sub DragDropSubURL(ByVal 作成フォルダ As String, ByVal 新頭文字 As String, ByVal e As System.Windows.Forms.DragEventArgs)
         Dim dat As String = e.Data.GetData(DataFormats.Text).ToString
 
         Dim 移し先ファイル名 As String
@@ -302,10 +302,10 @@ Partial Public Class Form1
     Private ListBoxSelectPath As String
     Private Sub ListBoxファイル_MouseMove(sender As Object, e As MouseEventArgs) Handles ListBoxファイル.MouseMove
         If (e.Button And MouseButtons.Left) <> MouseButtons.Left Then Return
-        Dim ComboBoxArea As New Rectangle
-        ComboBoxArea.Location = New Point(0, 0)
-        ComboBoxArea.Size = ListBoxファイル.Size
-        If Not (ComboBoxArea.Contains(e.Location)) Then
+        Dim ListBoxArea As New Rectangle
+        ListBoxArea.Location = New Point(0, 0)
+        ListBoxArea.Size = ListBoxファイル.Size
+        If Not (ListBoxArea.Contains(e.Location)) Then
             If Not (ListBoxSelectPath = "") Then
                 FileNameDrop(ListBoxSelectPath)
                 ListBoxSelectPath = ""
@@ -414,12 +414,12 @@ Partial Public Class Form1
     End Sub
 
     Private Sub 貼り付け1(ByVal i As Integer, ByVal path As String, ByVal 形式 As String, ByRef msg As String)
-        Dim 恒等 As String = ""
+        Dim 種別 As String = ""
 
         If System.IO.File.Exists(path) Then
-            恒等 = "file"
+            種別 = "file"
         ElseIf System.IO.Directory.Exists(path) Then
-            恒等 = "dir"
+            種別 = "dir"
         End If
 
         Dim FileName As String = IO.Path.GetFileName(path)
@@ -434,7 +434,7 @@ Partial Public Class Form1
         End If
         Dim 送り先path As String = IO.Path.Combine(ランチフォルダ, FileName)
         Try
-            Select Case 恒等
+            Select Case 種別
                 Case "file"
                     Select Case 形式
                         Case "COPY"

@@ -383,7 +383,7 @@ Partial Public Class Form1
         f.Dispose()
     End Sub
 
-    Private Sub ToolStripMenuItemンチボックスフォルダの場所の変更_Click(
+    Private Sub ToolStripMenuItemランチボックスフォルダの場所の変更_Click(
         ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItemランチボックスフォルダの場所の変更.Click
 
         Dim f As New Form設定_ランチフォルダ
@@ -832,7 +832,7 @@ Scene_F:
     ''' Folder buttons accept drops except the currently selected one. File buttons accept drops
     ''' only for internal links. Empty frames always accept.
     ''' </summary>
-    Private Sub menuBottons_DragEnter(ByVal sender As Object,
+    Private Sub menuButtons_DragEnter(ByVal sender As Object,
                             ByVal e As System.Windows.Forms.DragEventArgs)
         Dim ix As Integer = CInt(Val(CType(sender, Button).Name))
         If Not FilePaths(ix) = "" Then

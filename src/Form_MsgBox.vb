@@ -30,7 +30,7 @@ Public Class Form_MsgBox
 
     Private Sub width計算(ByVal txt As String)
         Dim Ft As Font = TextboxMsg.Font
-        Dim 行数 As Integer
+        Dim 高さ合計 As Integer
         Dim 幅 As Integer
         Dim LINES As String() = Split(txt, vbNewLine)
         Dim MaxWidth As Integer = 0
@@ -38,12 +38,12 @@ Public Class Form_MsgBox
             ' The trailing full-width space matches the one prefixed to the text.
             Dim tSize As Size = TextRenderer.MeasureText(LINE & "　", Ft)
             Dim tWidth As Integer = tSize.Width
-            行数 += tSize.Height
+            高さ合計 += tSize.Height
             MaxWidth = Math.Max(MaxWidth, tWidth)
         Next
-        ' 行数 sums pixel line heights plus 16 padding; delY can be negative, shrinking the form,
+        ' 高さ合計 sums pixel line heights plus 16 padding; delY can be negative, shrinking the form,
         ' and the textbox follows through its all-side anchors.
-        Dim delY As Integer = 行数 + 16 - TextboxMsg.Height
+        Dim delY As Integer = 高さ合計 + 16 - TextboxMsg.Height
         Dim delX As Integer = MaxWidth - TextboxMsg.Width
         If delX > 0 Then
             Me.Width += delX

@@ -1,7 +1,7 @@
 Public Class Form設定_キー配列
     Dim HeightSave As Integer
 
-    Private Sub Formキー配列_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Form設定_キー配列_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         HeightSave = Me.Height
         ' Shrinks the form so only the controls down to the detail button show, plus 4 pixels.
         ' HeightSave keeps the full height for Button詳細 to restore.

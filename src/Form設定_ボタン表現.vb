@@ -2,7 +2,7 @@ Public Class Form設定_ボタン表現
     Dim 読み込み中 As Boolean
     Dim 初期化中 As Boolean = False
 
-    Private Sub Formボタン定義_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub Form設定_ボタン表現_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         初期化()
     End Sub
 
@@ -288,17 +288,17 @@ Public Class Form設定_ボタン表現
         End With
     End Sub
 
-    Private Sub Button境色0_Click(sender As Object, e As EventArgs) Handles Button枠色0.Click
+    Private Sub Button枠色0_Click(sender As Object, e As EventArgs) Handles Button枠色0.Click
         Set枠色(Button枠色0)
         ボタン情報.枠色0 = Button枠色0.FlatAppearance.BorderColor
         色ボタン設定()
     End Sub
-    Private Sub Button境色1_Click(sender As Object, e As EventArgs) Handles Button枠色1.Click
+    Private Sub Button枠色1_Click(sender As Object, e As EventArgs) Handles Button枠色1.Click
         Set枠色(Button枠色1)
         ボタン情報.枠色1 = Button枠色1.FlatAppearance.BorderColor
         色ボタン設定()
     End Sub
-    Private Sub Button境色2_Click(sender As Object, e As EventArgs) Handles Button枠色2.Click
+    Private Sub Button枠色2_Click(sender As Object, e As EventArgs) Handles Button枠色2.Click
         Set枠色(Button枠色2)
         ボタン情報.枠色2 = Button枠色2.FlatAppearance.BorderColor
         色ボタン設定()
@@ -341,13 +341,13 @@ Public Class Form設定_ボタン表現
     Private Sub Button背景色0_MouseEnter(sender As Object, e As EventArgs) Handles Button背景色0.MouseEnter
         サンプル色設定(0)
     End Sub
-    Private Sub Button境色0_MouseEnter(sender As Object, e As EventArgs) Handles Button枠色0.MouseEnter
+    Private Sub Button枠色0_MouseEnter(sender As Object, e As EventArgs) Handles Button枠色0.MouseEnter
         サンプル色設定(0)
     End Sub
-    Private Sub Button境色1_MouseEnter(sender As Object, e As EventArgs) Handles Button枠色1.MouseEnter
+    Private Sub Button枠色1_MouseEnter(sender As Object, e As EventArgs) Handles Button枠色1.MouseEnter
         サンプル色設定(1)
     End Sub
-    Private Sub Button境色2_MouseEnter(sender As Object, e As EventArgs) Handles Button枠色2.MouseEnter
+    Private Sub Button枠色2_MouseEnter(sender As Object, e As EventArgs) Handles Button枠色2.MouseEnter
         サンプル色設定(2)
     End Sub
 
@@ -499,7 +499,7 @@ Public Class Form設定_ボタン表現
         Me.Activate()
     End Sub
 
-    Private Sub ComboBox定義名_SelectedIndexChanged_1(sender As Object, e As EventArgs) Handles ComboBox定義名.SelectedIndexChanged
+    Private Sub ComboBox定義名_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBox定義名.SelectedIndexChanged
         ' Acts only on a user selection of an existing entry. Programmatic changes happen without
         ' focus, and a typed new name leaves SelectedIndex at -1.
         If ComboBox定義名.Focused And ComboBox定義名.SelectedIndex >= 0 Then

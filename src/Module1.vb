@@ -450,17 +450,17 @@ Module Module1
 #End Region
 #Region "変換"
 
-    Public Function ColoerToString(color As Color) As String
+    Public Function ColorToString(color As Color) As String
         Dim コンバータ As New ColorConverter
         Return コンバータ.ConvertToString(color)
     End Function
 
-    Public Function StringToColoer(ColoerStr As String) As Color
-        If IsNothing(ColoerStr) Then
+    Public Function StringToColor(ColorStr As String) As Color
+        If IsNothing(ColorStr) Then
             Return Color.White
         End If
         Dim コンバータ As New ColorConverter
-        Return CType(コンバータ.ConvertFromString(ColoerStr), Color)
+        Return CType(コンバータ.ConvertFromString(ColorStr), Color)
     End Function
 
     Public Function FontToString(font As Font) As String
