@@ -129,17 +129,13 @@ Public Class Class画像作成
         Dim 生成名 As String = System.IO.Path.GetFileNameWithoutExtension(ファイル名)
         Dim 画像ファイルパス As String = System.IO.Path.Combine(保存フォルダ, 生成名 & "." & 画像種別)
 
-        Dim txType As Integer = btm0.Width
-        Dim tyType As Integer = btm0.Height
-
-
         Dim x, y As Integer
         ' This local Double hides the Single field of the same name.
         Dim 表示率 As Double
 
         If 縮小指示 Then
-            x = txType
-            y = tyType
+            x = btm0.Width
+            y = btm0.Height
 
             表示率 = 縮小率計算(x, y, 縮小枠)
         Else

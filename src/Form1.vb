@@ -49,9 +49,9 @@ Partial Public Class Form1
     ''' </summary>
     Public Function getHotModifier(shiftBits As Keys) As Integer
         Dim hM As Integer = 0
-        If (shiftBits And Keys.Alt) = Keys.Alt Then hM = hM Or 1
-        If (shiftBits And Keys.Shift) = Keys.Shift Then hM = hM Or 4
-        If (shiftBits And Keys.Control) = Keys.Control Then hM = hM Or 2
+        If (shiftBits And Keys.Alt) = Keys.Alt Then hM = hM Or KeyModifiers.Alt
+        If (shiftBits And Keys.Shift) = Keys.Shift Then hM = hM Or KeyModifiers.Shift
+        If (shiftBits And Keys.Control) = Keys.Control Then hM = hM Or KeyModifiers.Control
         Return hM
     End Function
     ''' <summary>
@@ -60,9 +60,9 @@ Partial Public Class Form1
     ''' </summary>
     Public Function getHotModifier(shifts As String) As Integer
         Dim hM As Integer = 0
-        If InStr(shifts, "Alt") > 0 Then hM = hM Or 1
-        If InStr(shifts, "Shift") > 0 Then hM = hM Or 4
-        If InStr(shifts, "Ctrl") > 0 Then hM = hM Or 2
+        If InStr(shifts, "Alt") > 0 Then hM = hM Or KeyModifiers.Alt
+        If InStr(shifts, "Shift") > 0 Then hM = hM Or KeyModifiers.Shift
+        If InStr(shifts, "Ctrl") > 0 Then hM = hM Or KeyModifiers.Control
         Return hM
     End Function
     ''' <summary>

@@ -47,7 +47,6 @@ Partial Public Class Form1
         Public Sub 変更keys(ByVal oldFolderPath As String, ByVal newFolderPath As String)
             Dim key As String = path短縮化(oldFolderPath)
             Dim newKey As String = path短縮化(newFolderPath)
-            Dim isUpd As Boolean = False
             Dim Ht2 As New Hashtable
             Dim ht2Data, Data As DictionaryEntry
             For Each Data In Ht
@@ -217,7 +216,6 @@ Partial Public Class Form1
             .画像種別 = "png"
             .画像作成("@icon")
         End With
-        obj = Nothing
     End Sub
 
     Private Sub 飾り画像作成(ByVal 画像パス As String)
@@ -230,7 +228,6 @@ Partial Public Class Form1
             .画像種別 = "jpg"
             .画像作成("@icon")
         End With
-        obj = Nothing
     End Sub
 
     Private Function DragDropGetPath(ByVal e As System.Windows.Forms.DragEventArgs) As String
@@ -302,9 +299,7 @@ Partial Public Class Form1
     Private ListBoxSelectPath As String
     Private Sub ListBoxファイル_MouseMove(sender As Object, e As MouseEventArgs) Handles ListBoxファイル.MouseMove
         If (e.Button And MouseButtons.Left) <> MouseButtons.Left Then Return
-        Dim ListBoxArea As New Rectangle
-        ListBoxArea.Location = New Point(0, 0)
-        ListBoxArea.Size = ListBoxファイル.Size
+        Dim ListBoxArea As New Rectangle(New Point(0, 0), ListBoxファイル.Size)
         If Not (ListBoxArea.Contains(e.Location)) Then
             If Not (ListBoxSelectPath = "") Then
                 FileNameDrop(ListBoxSelectPath)
@@ -516,9 +511,9 @@ Partial Public Class Form1
         obj.Position = 0    '同じプロセス内では書き込んだ位置のままの stream が返る
         obj.Read(data, 0, data.Length)
         Select Case data(0)
-            Case 2
+            Case DragDropEffects.Move
                 Return "MOVE"
-            Case 5
+            Case DragDropEffects.Copy Or DragDropEffects.Link
                 Return "COPY"
             Case Else
                 Return ""
@@ -559,9 +554,9 @@ Partial Public Class Form1
         Dim data() As Byte = New Byte(3) {}
         Select Case effect
             Case "MOVE"
-                data(0) = 2
+                data(0) = DragDropEffects.Move
             Case "COPY"
-                data(0) = 5
+                data(0) = DragDropEffects.Copy Or DragDropEffects.Link
         End Select
         data(1) = 0
         data(2) = 0

@@ -439,8 +439,7 @@ Partial Public Class Form1
     Private Sub menuButtons_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
 
         Dim r As Rectangle
-        Dim offset As Point = New Point(0, 0)
-        r.Location = offset
+        r.Location = New Point(0, 0)
         ' Every button is assumed to be the size of menuButtons(0). e.Location is relative to the
         ' sender, so for an 80x40 button, a point of (85,10) lies outside it and starts the drag.
         r.Size = menuButtons(0).Size
@@ -477,7 +476,6 @@ Partial Public Class Form1
     End Sub
 
     Private Sub menuButtons_Enter(ByVal sender As Object, ByVal e As System.EventArgs)
-        Dim ix As Integer = CInt(Val(CType(sender, Button).Name))
         ' Entering a button activates the form and brings the decoration image, or the list box if
         ' there is none, to the front.
         Me.Activate()

@@ -149,7 +149,6 @@ Partial Public Class Form1
         Private Sub ランチリンクファイル再作成(ByVal oldKey As String, ByVal newKey As String, ByVal value As String)
             Dim oldPath正規化 As String = path正規化(oldKey)
             Dim newPath正規化 As String = path正規化(newKey)
-            Dim 内部リンクの値 As String = path正規化(value)
             If IO.File.Exists(oldPath正規化) Then IO.File.Delete(oldPath正規化)
             ランチリンクファイルの作成(newPath正規化, value)
         End Sub

@@ -107,7 +107,6 @@ Partial Public Class Form1
             BeepTitle(ex.Message)
         End Try
     End Sub
-    '120_ランチフォルダ読込
 
     Private Sub 読込表示_クリア()
         For ix As Integer = 0 To IxMax
@@ -163,7 +162,6 @@ Partial Public Class Form1
         Next
     End Sub
     Private Sub 読込表示_file(files() As String)
-        Dim iconPath As String = ""
         Dim path As String
         Dim attr As System.IO.FileAttributes
         Dim ext As String       'ファイル拡張子
@@ -284,7 +282,6 @@ Partial Public Class Form1
         gra.Dispose()
     End Sub
     Private Sub リンクアイコン描画付加(ByRef img As Image)
-        Dim mark As Image = My.Resources.ショートカット32
         Dim gra As Graphics = Graphics.FromImage(img)
         gra.DrawImage(img, 0, 16)
         gra.Dispose()
@@ -365,7 +362,6 @@ Partial Public Class Form1
     Private Sub Window幅設定()
         Dim gapX As Integer = ボタン情報.格子幅
         Dim wP As Integer = 0
-        Dim hP As Integer = 0
         Dim W As Integer = 0
 
         ' The side panel is as tall as the button area minus one grid gap above and one below.
@@ -378,7 +374,6 @@ Partial Public Class Form1
                 ' image, wP is 600.
                 wP = hMax * (img.Width / img.Height)
                 W = wP + gapX
-                img = Nothing
             Catch ex As Exception    'Smaniでイベント処理中、ファイルを取り除いた時への対応
             End Try
         Else

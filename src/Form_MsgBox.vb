@@ -31,7 +31,6 @@ Public Class Form_MsgBox
     Private Sub width計算(ByVal txt As String)
         Dim Ft As Font = TextboxMsg.Font
         Dim 高さ合計 As Integer
-        Dim 幅 As Integer
         Dim LINES As String() = Split(txt, vbNewLine)
         Dim MaxWidth As Integer = 0
         For Each LINE As String In LINES

@@ -31,7 +31,6 @@ Public Class Form設定_スタートアップ
 
     Private Sub スタートアップに登録()
         Dim exePath = Application.ExecutablePath
-        Dim exeDir = My.Application.Info.DirectoryPath
         Dim linkPath = ショートカットファイルパス名()
         ' An existing shortcut is kept rather than rewritten, which keeps the Load-time event
         ' harmless.

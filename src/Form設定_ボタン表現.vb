@@ -513,7 +513,6 @@ Public Class Form設定_ボタン表現
     End Sub
 
     Private Sub Buttonボタン定義_Click(sender As Object, e As EventArgs) Handles Buttonボタン定義.Click
-        Dim i As String = My.Application.Info.DirectoryPath
         Form1.実行(ButtonDefPath)
     End Sub
 

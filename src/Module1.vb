@@ -32,11 +32,8 @@ Module Module1
     End Sub
 
     Public Sub Formをマウス位置に配置(ByVal fm As Form, ByVal 相対point As Point)
-        Dim location As Point
-
         ' Puts the offset point under the cursor before clamping to the working area.
-        location = Cursor.Position - 相対point
-        fm.Location = location
+        fm.Location = Cursor.Position - 相対point
         Formを画面内に収める(fm)
 
     End Sub
@@ -416,15 +413,15 @@ Module Module1
     ''' </summary>
     Public Function キー表現(shiftBits As Integer, keyName As String) As String
         Dim キー As String = ""
-        If (shiftBits And &H40000) = &H40000 Then
+        If (shiftBits And Keys.Alt) = Keys.Alt Then
             キー = "Alt+" & キー
         End If
 
-        If (shiftBits And &H10000) = &H10000 Then
+        If (shiftBits And Keys.Shift) = Keys.Shift Then
             キー = "Shift+" & キー
         End If
 
-        If (shiftBits And &H20000) = &H20000 Then
+        If (shiftBits And Keys.Control) = Keys.Control Then
             キー = "Ctrl+" & キー
         End If
 
@@ -442,9 +439,7 @@ Module Module1
     End Function
 
     Public Function 標準基本フォルダ() As String
-        Dim path As String
-        path = IO.Path.Combine(My.Application.Info.DirectoryPath, "LaunchBox")
-        Return path
+        Return IO.Path.Combine(My.Application.Info.DirectoryPath, "LaunchBox")
     End Function
 
 #End Region
