@@ -242,7 +242,7 @@ Partial Public Class Form1
                 .AllowDrop = True
                 AddHandler .MouseHover, AddressOf menuButtons_MouseHover
                 AddHandler .MouseDown, AddressOf menuButtons_MouseDown
-                AddHandler .MouseUp, AddressOf menuButtons_Mouseup
+                AddHandler .MouseUp, AddressOf menuButtons_MouseUp
 
                 AddHandler .DragDrop, AddressOf menuButtons_DragDrop
                 AddHandler .DragEnter, AddressOf menuButtons_DragEnter

@@ -181,19 +181,19 @@ Partial Public Class Form1
         Dim DispName As String = Nothing
 
         If dat.IndexOf("\"c) > -1 Then
-            Dim B() As String = dat.Split("\"c)
-            URL = B(0)
-            DispName = B(1)
+            Dim parts() As String = dat.Split("\"c)
+            URL = parts(0)
+            DispName = parts(1)
         Else
             Dim stream As IO.MemoryStream = CType(e.Data.GetData("FileGroupDescriptor"), IO.MemoryStream)
             stream.Seek(76, IO.SeekOrigin.Begin)
-            Dim LEN1 As Integer = 0
+            Dim nameLength As Integer = 0
             While stream.ReadByte > 0
-                LEN1 += 1
+                nameLength += 1
             End While
-            Dim bs As Byte() = New Byte(LEN1 - 1) {}
+            Dim bs As Byte() = New Byte(nameLength - 1) {}
             stream.Seek(76, IO.SeekOrigin.Begin)
-            stream.Read(bs, 0, LEN1)
+            stream.Read(bs, 0, nameLength)
             stream.Close()
             DispName = System.Text.Encoding.GetEncoding("Shift_JIS").GetString(bs)
             If DispName.ToLower.EndsWith(".url") Then

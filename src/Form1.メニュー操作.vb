@@ -451,7 +451,7 @@ Partial Public Class Form1
         End If
     End Sub
 
-    Private Sub menuButtons_Mouseup(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub menuButtons_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
 
         Timer1.Stop()
         If (e.Button And System.Windows.Forms.MouseButtons.Left) = System.Windows.Forms.MouseButtons.Left Then

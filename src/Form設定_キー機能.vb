@@ -148,7 +148,7 @@ Public Class Form設定_キー機能
     Private Function keyDownSub(TextBox As TextBox, e As KeyEventArgs) As Keys
 
         Dim Modifiers As Keys = System.Windows.Forms.Control.ModifierKeys
-        Dim srtmsg, txtmsg As String
+        Dim keyName, txtmsg As String
         Dim kk As Keys
 
 
@@ -156,13 +156,13 @@ Public Class Form設定_キー機能
 
             Case Keys.Alt, Keys.ControlKey, Keys.ShiftKey, Keys.Menu
                 kk = Keys.None
-                srtmsg = ""
+                keyName = ""
             Case Else
-                srtmsg = e.KeyCode.ToString
+                keyName = e.KeyCode.ToString
                 kk = e.KeyData
         End Select
 
-        txtmsg = キー表現(Modifiers, srtmsg)
+        txtmsg = キー表現(Modifiers, keyName)
         TextBox.Text = txtmsg
         ' Marks the key as handled so the text box does not act on it.
         e.Handled = True
