@@ -157,7 +157,7 @@ Public Class Class画像作成
             Dim g1 As Graphics = Graphics.FromImage(btm1)
 
             g1.InterpolationMode = get補完種別()
-            g1.DrawImage(btm0, 0, 0, CInt(x), CInt(y))
+            g1.DrawImage(btm0, 0, 0, x, y)
 
             g1.Dispose()
 
