@@ -299,7 +299,9 @@ Partial Public Class Form1
     Private ListBoxSelectPath As String
     Private Sub ListBoxファイル_MouseMove(sender As Object, e As MouseEventArgs) Handles ListBoxファイル.MouseMove
         If (e.Button And MouseButtons.Left) <> MouseButtons.Left Then Return
-        Dim ListBoxArea As New Rectangle(New Point(0, 0), ListBoxファイル.Size)
+        Dim ListBoxArea As New Rectangle
+        ListBoxArea.Location = New Point(0, 0)
+        ListBoxArea.Size = ListBoxファイル.Size
         If Not (ListBoxArea.Contains(e.Location)) Then
             If Not (ListBoxSelectPath = "") Then
                 FileNameDrop(ListBoxSelectPath)
